@@ -71,7 +71,7 @@ Rept:
         Array.Resize(DataDisplay, Count)
         ' Reversed to list the newest bet first, then reversed back so DataDisplay keeps file
         ' order.
-        Array.Reverse(DataDisplay) : TextBox6.Lines = DataDisplay
+        Array.Reverse(DataDisplay) : TextBox6.Text = Join(DataDisplay, vbCrLf)
         Array.Reverse(DataDisplay) : AvOdds = 0
         For f = 2 To Count
             ' Fixed columns: time 1-8, course 9-26, selection 27-46, odds 47-53, bank 54-65,
@@ -302,6 +302,18 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
             ClearAll()
         End If
     End Sub
+    Private Function StakingSteps(ByVal Losses As Integer) As Single
+        ' The stake after that many losses in a row, built with Button1_Click's stake rule.
+        Dim StepNo As Integer
+        Dim StepStake As Single = BaseStake
+        Dim StepTot As Single = 0
+        For StepNo = 1 To Losses
+            StepTot = StepTot + StepStake
+            StepStake = (StepTot + (BaseStake * 1.8) + NewStake) / Val(TextBox5.Text)
+            StepStake = StepStake + (StepStake * 0.05)
+        Next
+        Return StepStake
+    End Function
     Private Sub TabPage2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles TabPage2.Paint
         PictureBox1.Refresh() : Graph()
     End Sub

@@ -13,8 +13,20 @@ Partial Public Class Form1
     Private BaseStake As Single
     Private Stake As Single
     Private NewStake As Single
-    Private StrResult() As String
+    Private StrResult(9999) As String
     Private StakeTot As Single
+    Private Ans, MsgBank As MsgBoxResult
+    Private Count, LR, chkchk As Integer
+    Private Data, WL As String
+    Private History(9999), DataDisplay(9999), StrTime(9999), StrCourse(9999), StrSel(9999) As String
+    Private StrOdds(9999), StrBank(9999) As Single
+    Private Bank, StartBank, NewBank, StakeRem, AvOdds, chkdigit, chkx, chky, x, y, x1, y1 As Single
+    Private Live As Boolean
+    Private objGraph As Graphics
+    Private TodayDate As Integer = Now.Day
+    Private TodayMonth As Integer = Now.Month
+    Private TodayYear As Integer = Now.Year
+    Private TodayHour As Integer = Now.Hour
 
     Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
