@@ -257,7 +257,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
         TextBox5.Text = NewOdds : Label9.Text = NewOdds
         ' Chky2 counts the losses since the last win, looking back at most 20 records.
         Chky1 = 0 : Chky2 = 0 : If Count < 20 Then Chky1 = 1 _
-        Else : Chky1 = Count - 20
+        Else Chky1 = Count - 20
         For f = Count To Chky1 Step -1
             If StrResult(f) = "W" Then Exit For
             If StrResult(f) = "L" Then Chky2 = Chky2 + 1
@@ -280,7 +280,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
         ' With a single losing bet, the loss is measured from StartBank. Otherwise it is the drop
         ' from the earliest loss in the run to the latest record.
         If Count = 2 And chkchk = 1 Then StakeTot = StartBank - StrBank(Count) _
-        Else : StakeTot = StakeTot - StrBank(Count)
+        Else StakeTot = StakeTot - StrBank(Count)
         ' Example: a loss of 10, BaseStake 1, NewStake 0 and odds 4 give 11.8 / 4 = 2.95, and
         ' adding 4.5% shows 3.08.
         Stake = (StakeTot + (BaseStake * 1.8) + NewStake) / Val(TextBox5.Text)

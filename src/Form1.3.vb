@@ -5,10 +5,6 @@ Imports System.Drawing.Bitmap
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' f is also the index the Safety handler reads, so a loop that reuses it changes which result
-    ''' is checked.
-    ''' </summary>
     Private f As Integer      'used in loops etc
     Private BaseStake As Single
     Private Stake As Single
@@ -63,7 +59,7 @@ Partial Public Class Form1
         End If
         'this tries to keep the stake at minimal level
         '          profit            stake
-        If StrResult(f + 1) = "L" And Not Label9.Text = "***" And Label46.Text = "Safety ON" Then
+        If StrResult(Count) = "L" And Not Label9.Text = "***" And Label46.Text = "Safety ON" Then
             ' StakeTot 10, BaseStake 5, odds 3 gives (10 + 9) / 3 = 6.33. TextBox5 must parse with
             ' CDbl or this throws.
             Stake = (StakeTot + (BaseStake * 1.8)) / CDbl(TextBox5.Text)
@@ -71,7 +67,7 @@ Partial Public Class Form1
         End If
 
         '          profit            stake
-        If StrResult(f + 1) = "L" And Not Label9.Text = "***" And Label46.Text = "Safety OFF" Then
+        If StrResult(Count) = "L" And Not Label9.Text = "***" And Label46.Text = "Safety OFF" Then
             ' Adds NewStake, then 5% more: (10 + 9 + 6) / 3 = 8.33, then 8.75.
             Stake = ((StakeTot + (BaseStake * 1.8) + NewStake)) / CDbl(TextBox5.Text)
             Stake = Stake + (Stake * 0.05)

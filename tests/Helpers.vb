@@ -27,6 +27,11 @@ Friend Module Helpers
         GetType(Form1).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)
     End Sub
 
+    ''' <summary>Clicks a control that has no PerformClick (Label, CheckBox), through its Click event.</summary>
+    Friend Sub ClickOn(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
     Friend Function Field(ByVal form As Form1, ByVal name As String) As Object
         Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
     End Function
