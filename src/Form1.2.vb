@@ -92,7 +92,7 @@ Rept:
             ' A win adds its odds in points and a loss costs 1 point, e.g. two wins at 3 and one
             ' loss give 5 points.
             If StrResult(f) = "W" Then Wins = Wins + 1 : Sum = Sum + StrOdds(f) _
-            Else : Sum = Sum - 1 : Loss = Loss + 1
+            Else Sum = Sum - 1 : Loss = Loss + 1
         Next : Label33.Text = (CInt(Sum * 100)) / 100 & " points"
         Label23.Text = Wins : Label25.Text = Loss
         ' The win rate is taken over all Count - 1 bets, e.g. 4 wins in 10 bets gives 40%.
@@ -102,7 +102,7 @@ Rept:
             ' Counts results from record Count - 25 through Count.
             For f = Count - 25 To Count
                 If StrResult(f) = "W" Then Wins = Wins + 1 _
-                Else : Loss = Loss + 1
+                Else Loss = Loss + 1
             Next
         End If
         If Count >= 2 Then
@@ -318,7 +318,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
         PictureBox1.Refresh() : Graph()
     End Sub
     Private Sub BackupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupToolStripMenuItem.Click
-        Dim strFilePath As String = "HorseHistory.txt" ' default path
+        Dim strFilePath As String = "Horsehistory.txt" ' default path
         ' Str adds a leading space for non-negative values, and Mid$ over the full length keeps
         ' it, so the backup name starts with that space.
         Dim strFilePath2 As String = Mid$(Str(TodayDate), 1, Len(Str(TodayDate)))
@@ -327,7 +327,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
         ' first.
         If System.IO.File.Exists(strFilePath) Then _
             System.IO.File.Delete(strFilePath3) : System.IO.File.Copy(strFilePath, strFilePath3) _
-        Else : System.IO.File.Create(strFilePath3) : System.IO.File.Copy(strFilePath, strFilePath3)
+        Else System.IO.File.Create(strFilePath3) : System.IO.File.Copy(strFilePath, strFilePath3)
         MsgBox("File Copied", , "OK")
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -366,7 +366,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
     End Sub
     Private Sub KeepOnTopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeepOnTopToolStripMenuItem.Click
         If KeepOnTopToolStripMenuItem.Checked = False Then Me.TopMost = True : KeepOnTopToolStripMenuItem.Checked = True _
-        Else : Me.TopMost = False : KeepOnTopToolStripMenuItem.Checked = False
+        Else Me.TopMost = False : KeepOnTopToolStripMenuItem.Checked = False
     End Sub
     ''' <summary>
     ''' Replaces the odds after a late non-runner without recalculating the stake.

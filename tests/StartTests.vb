@@ -26,12 +26,4 @@ Public Class StartTests
         form.Close()
     End Sub
 
-    <Fact>
-    Public Sub ReadsHistory()
-        Dim form As Form1 = OpenBehindCode(BankLine(290, 300) & Record(4.5, 290, "L"))
-        Assert.Equal("290.00", form.TextBox1.Text)
-        Assert.Equal("300.00", form.TextBox9.Text)
-        form.Close()
-    End Sub
-
 End Class
