@@ -17,12 +17,12 @@ Friend Module Helpers
     End Function
 
     ''' <summary>Starts behind the daily code: does what TextBox7 does once the code is right.</summary>
-    Friend Function OpenBehindCode(ByVal history As String, ParamArray answers() As String) As Form1
+    Friend Function OpenBehindCode(ByVal history As String) As Form1
         Dim form As Form1 = OpenForm(history)
         For Each item In {form.ResetAllFilesToolStripMenuItem, form.ResetBankToolStripMenuItem, form.AddToolStripMenuItem, form.RetrieveMoneyToolStripMenuItem}
             item.Enabled = True
         Next
-        Answering(answers, Sub() Invoke(form, "MainProg"))
+        Assert.Empty(Answering({}, Sub() Invoke(form, "MainProg")))
         Return form
     End Function
 
