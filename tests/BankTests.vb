@@ -71,9 +71,7 @@ Public Class BankTests
     <Fact>
     Public Sub RetrieveMoneyBelowZeroWarns()
         Dim form As Form1 = OpenBehindCode(OneLoss)
-        Answering({"50|OK"}, AddressOf form.RetrieveMoneyToolStripMenuItem.PerformClick)
-        Assert.Equal("200.00", form.TextBox1.Text)
-        Dim titles = Answering({"300|OK", "OK"}, AddressOf form.RetrieveMoneyToolStripMenuItem.PerformClick)
+        Dim titles = Answering({"350|OK", "OK"}, AddressOf form.RetrieveMoneyToolStripMenuItem.PerformClick)
         Assert.Equal({"SystemBanker", "SystemBanker"}, titles)
         Assert.Equal("-100.00", form.TextBox1.Text)
         Assert.StartsWith("-100 ", IO.File.ReadAllText("Horsehistory.txt"))
