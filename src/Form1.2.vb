@@ -83,7 +83,7 @@ Rept:
             StrBank(f) = Val(Mid$(History(f), 54, 12))
             StrResult(f) = Mid$(History(f), 66, 1)
             AvOdds = AvOdds + StrOdds(f)
-        Next : AvOdds = (AvOdds / (Count - 1)) + 1
+        Next : If Count >= 2 Then AvOdds = (AvOdds / (Count - 1)) + 1
         Label39.Text = Format(AvOdds, "######.##")
         TextBox3.Enabled = True : TextBox4.Enabled = True : TextBox5.Enabled = True : TextBox1.Enabled = True : TextBox6.Enabled = True : PictureBox1.Enabled = True : Button1.Enabled = True : Button3.Enabled = True
         Label21.Text = Count - 1 : TextBox2.Enabled = True : TextBox2.Focus()
@@ -99,16 +99,17 @@ Rept:
         If Count >= 2 Then Label27.Text = CInt(100 / (Count - 1) * Wins) & "%"
         Wins = Nothing : Loss = Nothing
         If Count > 25 Then
-            ' Counts results from record Count - 25 through Count.
-            For f = Count - 25 To Count
+            ' Counts the results of the latest 25 bets, records Count - 24 through Count.
+            For f = Count - 24 To Count
                 If StrResult(f) = "W" Then Wins = Wins + 1 _
                 Else Loss = Loss + 1
             Next
         End If
         If Count >= 2 Then
-            ' Zero counts are raised to 1, so Wins + Loss is never zero.
-            If Wins = Nothing Then Wins = 1
-            If Loss = Nothing Then Loss = 1
+            ' With 25 bets or fewer no results were counted, and zero counts are raised to 1, so Wins + Loss
+            ' is never zero.
+            If Wins = Nothing And Count <= 25 Then Wins = 1
+            If Loss = Nothing And Count <= 25 Then Loss = 1
             WinsOdds = Wins * (100 / (Wins + Loss))
             If Count > 25 Then Label29.Text = Convert.ToInt32(WinsOdds * 100) / 100 & "%" Else Label29.Text = 0
             ' LR counts the unbroken run of losses back from the latest bet.
@@ -135,6 +136,7 @@ Rept:
     Private Sub Graph()
         ' Drawing on CreateGraphics is not kept, so callers Refresh first and redraw after every
         ' focus or paint change.
+        If objGraph IsNot Nothing Then objGraph.Dispose()
         objGraph = PictureBox1.CreateGraphics()
         Dim Freq As Integer
         ' Draws nothing unless TextBox7 holds TodayDate * TodayMonth * TodayYear and there are
@@ -274,12 +276,12 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
             ' chkchk stays 1 only when the walk reaches record 2 without finding a win.
             chkchk = 0
             If StrResult(f) = "W" Then Exit Do
-            StakeTot = StrBank(f) : chkchk = 1
+            StakeTot = StrBank(f - 1) : chkchk = 1
             f = f - 1
         Loop
-        ' With a single losing bet, the loss is measured from StartBank. Otherwise it is the drop
-        ' from the earliest loss in the run to the latest record.
-        If Count = 2 And chkchk = 1 Then StakeTot = StartBank - StrBank(Count) _
+        ' When every bet has lost, the loss is measured from StartBank. Otherwise it is the drop from
+        ' the bank before the earliest loss in the run to the latest record.
+        If Count >= 2 And chkchk = 1 Then StakeTot = StartBank - StrBank(Count) _
         Else StakeTot = StakeTot - StrBank(Count)
         ' Example: a loss of 10, BaseStake 1, NewStake 0 and odds 4 give 11.8 / 4 = 2.95, and
         ' adding 4.5% shows 3.08.
@@ -327,7 +329,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
         ' first.
         If System.IO.File.Exists(strFilePath) Then _
             System.IO.File.Delete(strFilePath3) : System.IO.File.Copy(strFilePath, strFilePath3) _
-        Else System.IO.File.Create(strFilePath3) : System.IO.File.Copy(strFilePath, strFilePath3)
+        Else System.IO.File.Create(strFilePath).Close() : System.IO.File.Copy(strFilePath, strFilePath3, True)
         MsgBox("File Copied", , "OK")
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click

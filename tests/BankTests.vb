@@ -29,7 +29,7 @@ Public Class BankTests
             history &= Record(4, 300, "L") & Record(4, 300, "L") & Record(3, 300, "W")
         Next
         Dim form As Form1 = OpenBehindCode(history & Record(4, 300, "L") & Record(5, 299, "L"))
-        Assert.Equal({"26", "8", "18", "31%", "30.77%", "30", "6 points", "12", "2.5", "4.73", "2"},
+        Assert.Equal({"26", "8", "18", "31%", "32%", "30", "6 points", "12", "2.5", "4.73", "2"},
                      {form.Label21.Text, form.Label23.Text, form.Label25.Text, form.Label27.Text, form.Label29.Text, form.Label32.Text,
                       form.Label33.Text, form.Label34.Text, form.Label36.Text, form.Label39.Text, form.Label42.Text})
         Assert.Equal(Record(5, 299, "L").TrimEnd(), form.TextBox6.Lines(0))
@@ -46,6 +46,7 @@ Public Class BankTests
         Assert.Single(IO.File.ReadAllLines("Horsehistory.txt"))
         Assert.Equal("", form.TextBox6.Text)
         Assert.Equal("500.00", form.TextBox9.Text)
+        Assert.Equal("", form.Label39.Text)
     End Sub
 
     <Fact>

@@ -32,6 +32,26 @@ Public Class BetTests
     End Sub
 
     <Fact>
+    Public Sub FractionalOddsAreReadByVal()
+        ' "9/2" is read as 9, as the checks around the stake read it: (10 + 0.7714) / 9 = 1.1968, plus 5% = 1.2567
+        Dim form As Form1 = EnterBet(LosingRun, "9/2")
+        Assert.Equal("1.26", form.TextBox10.Text)
+        Assert.Equal("9", form.Label9.Text)
+    End Sub
+
+    <Fact>
+    Public Sub WholeLosingRunIsRecovered()
+        ' A loss of 10 after a win at 300, and two losses from the start of 300, both make a loss of 10 to win back.
+        For Each history As String In {BankLine(290, 300) & Record(3, 300, "W") & Record(4.5, 290, "L"),
+                                       BankLine(290, 300) & Record(4.5, 295, "L") & Record(4.5, 290, "L")}
+            Dim form As Form1 = EnterBet(history, "4.5")
+            Assert.Equal("2.51", form.TextBox10.Text)
+            Answering({"3|OK"}, AddressOf form.Button4.PerformClick)
+            Assert.Equal("3.75", form.TextBox10.Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EmptyFieldsAreRefused()
         Dim form As Form1 = EnterBet(LosingRun, "", "Yes", "OK")
         Assert.Equal({"Confirm?", "Error:"}, Titles)
