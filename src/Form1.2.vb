@@ -142,16 +142,16 @@ Rept:
         ' Draws nothing unless TextBox7 holds TodayDate * TodayMonth * TodayYear and there are
         ' more than three records.
         If Not (Val(TextBox7.Text) = (TodayDate * TodayMonth * TodayYear) And Count > 3) Then Exit Sub
-        chkdigit = Nothing
+        PeakBank = Nothing
         For f = 2 To Count
-            If StrBank(f) > chkdigit Then chkdigit = StrBank(f)
+            If StrBank(f) > PeakBank Then PeakBank = StrBank(f)
         Next
         Freq = 1 : If Count > 480 Then Freq = Int(Count / 480) + 1
         ' The highest bank maps to 195 px above the baseline at y = 200, and x spreads the records
         ' over 480 px. Example: a peak of 1000 puts a bank of 500 at y = Int(102.5) = 102.
-        chky = 195 / chkdigit : chkx = 480 / (Count - 2)
+        YScale = 195 / PeakBank : XStep = 480 / (Count - 2)
         For f = 1 To Count - Freq
-            x = (f * chkx) - chkx : y = Int(200 - (chky * StrBank(f + 1)))
+            x = (f * XStep) - XStep : y = Int(200 - (YScale * StrBank(f + 1)))
             ' The first point draws a zero-length segment from itself.
             If f = 1 Then x1 = x : y1 = y
             objGraph.DrawLine(Pens.White, x, y, x1, y1) : objGraph.DrawLine(Pens.Red, x, y, x1, y1)
@@ -273,15 +273,15 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
             StrOdds(f) = Val(Mid$(History(f), 47, 7))
             StrBank(f) = Val(Mid$(History(f), 54, 12))
             StrResult(f) = Mid$(History(f), 66, 1)
-            ' chkchk stays 1 only when the walk reaches record 2 without finding a win.
-            chkchk = 0
+            ' AllLost stays 1 only when the walk reaches record 2 without finding a win.
+            AllLost = 0
             If StrResult(f) = "W" Then Exit Do
-            StakeTot = StrBank(f - 1) : chkchk = 1
+            StakeTot = StrBank(f - 1) : AllLost = 1
             f = f - 1
         Loop
         ' When every bet has lost, the loss is measured from StartBank. Otherwise it is the drop from
         ' the bank before the earliest loss in the run to the latest record.
-        If Count >= 2 And chkchk = 1 Then StakeTot = StartBank - StrBank(Count) _
+        If Count >= 2 And AllLost = 1 Then StakeTot = StartBank - StrBank(Count) _
         Else StakeTot = StakeTot - StrBank(Count)
         ' Example: a loss of 10, BaseStake 1, NewStake 0 and odds 4 give 11.8 / 4 = 2.95, and
         ' adding 4.5% shows 3.08.

@@ -12,11 +12,11 @@ Partial Public Class Form1
     Private StrResult(9999) As String
     Private StakeTot As Single
     Private Ans, MsgBank As MsgBoxResult
-    Private Count, LR, chkchk As Integer
+    Private Count, LR, AllLost As Integer
     Private Data, WL As String
     Private History(9999), DataDisplay(9999), StrTime(9999), StrCourse(9999), StrSel(9999) As String
     Private StrOdds(9999), StrBank(9999) As Single
-    Private Bank, StartBank, NewBank, StakeRem, AvOdds, chkdigit, chkx, chky, x, y, x1, y1 As Single
+    Private Bank, StartBank, NewBank, StakeRem, AvOdds, PeakBank, XStep, YScale, x, y, x1, y1 As Single
     Private Live As Boolean
     Private objGraph As Graphics
     Private TodayDate As Integer = Now.Day
