@@ -239,30 +239,30 @@ Rept:
         System.Diagnostics.Process.Start("http://www.ralneza.example/forum/")
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim NewSum As String
-        Dim Chky1, Chky2 As Integer
+        Dim OddsAnswer As String
+        Dim OldestChecked, LoseCount As Integer
         Dim NewOdds As Single
-Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
-        If NewSum = "" Then Exit Sub
-        For f = 1 To Len(NewSum)
-            If Mid(NewSum, f, 1) = "," Then
-                MsgBox("Unacceptable Character ','") : NewSum = "" : GoTo Input
+Input:  OddsAnswer = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
+        If OddsAnswer = "" Then Exit Sub
+        For f = 1 To Len(OddsAnswer)
+            If Mid(OddsAnswer, f, 1) = "," Then
+                MsgBox("Unacceptable Character ','") : OddsAnswer = "" : GoTo Input
             End If
-        Next : NewSum = Val(NewSum)
+        Next : OddsAnswer = Val(OddsAnswer)
 
-        If NewSum = 0 Then _
+        If OddsAnswer = 0 Then _
             MsgBox("Odds can not be zero.", , "Odds Error") : GoTo Input
-        If (NewSum < 0.0001) Or (NewSum > 9999) Then _
-            MsgBox("Your odds are out of range", , "Odds Error") Else GoTo 33
+        If (OddsAnswer < 0.0001) Or (OddsAnswer > 9999) Then _
+            MsgBox("Your odds are out of range", , "Odds Error") Else GoTo Accept
         GoTo Input
-33:     NewOdds = (CInt(CDbl(NewSum) * 100)) / 100
+Accept: NewOdds = (CInt(CDbl(OddsAnswer) * 100)) / 100
         TextBox5.Text = NewOdds : Label9.Text = NewOdds
-        ' Chky2 counts the losses since the last win, looking back at most 20 records.
-        Chky1 = 0 : Chky2 = 0 : If Count < 20 Then Chky1 = 1 _
-        Else Chky1 = Count - 20
-        For f = Count To Chky1 Step -1
+        ' LoseCount counts the losses since the last win, looking back at most 20 records.
+        OldestChecked = 0 : LoseCount = 0 : If Count < 20 Then OldestChecked = 1 _
+        Else OldestChecked = Count - 20
+        For f = Count To OldestChecked Step -1
             If StrResult(f) = "W" Then Exit For
-            If StrResult(f) = "L" Then Chky2 = Chky2 + 1
+            If StrResult(f) = "L" Then LoseCount = LoseCount + 1
         Next : BaseStake = StartBank / 700
         NewStake = (Bank - StartBank) / 700
         If NewStake <= 0 Then NewStake = 0
@@ -297,7 +297,7 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
         If ComboBox1.Text = "Exchange" And Stake < 2 Then Stake = 2
         TextBox10.Text = Format(Stake, "####0.00")
         ' The bank must cover StakingSteps for the current loss count, or the form is cleared.
-        If Bank - StakingSteps(Chky2) < 0 Then
+        If Bank - StakingSteps(LoseCount) < 0 Then
             MsgBox("You do not have enough in the" & Chr(13) _
                 & "bank to cover the bet." & Chr(13) & Chr(13) & _
                 "You need to ADD MONEY", , "Bank Bust!")
@@ -374,21 +374,21 @@ Input:  NewSum = InputBox("Enter updated odds", "Updated Odds", "", 100, 100)
     ''' Replaces the odds after a late non-runner without recalculating the stake.
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim NewSum As String
+        Dim OddsAnswer As String
         Dim NewOdds As Single
-Inputs: NewSum = InputBox("Enter Adjusted Odds:" & Chr(13) & "(After a late non-runner, and bet already placed)", "Rule 4", "", 100, 100)
-        If NewSum = "" Then Exit Sub
-        For f = 1 To Len(NewSum)
-            If Mid(NewSum, f, 1) = "," Then
+Inputs: OddsAnswer = InputBox("Enter Adjusted Odds:" & Chr(13) & "(After a late non-runner, and bet already placed)", "Rule 4", "", 100, 100)
+        If OddsAnswer = "" Then Exit Sub
+        For f = 1 To Len(OddsAnswer)
+            If Mid(OddsAnswer, f, 1) = "," Then
                 MsgBox("Unacceptable Character ','" & Chr(13) & "Input not accepted") : GoTo Inputs
             End If
-        Next : NewSum = Val(NewSum)
-        If NewSum = 0 Then _
+        Next : OddsAnswer = Val(OddsAnswer)
+        If OddsAnswer = 0 Then _
             MsgBox("Odds can not be zero.", , "Odds Error") : GoTo Inputs
-        If (NewSum < 0.0001) Or (NewSum > 9999) Then _
-             MsgBox("Your odds are out of range", , "Odds Error") Else GoTo 332
+        If (OddsAnswer < 0.0001) Or (OddsAnswer > 9999) Then _
+             MsgBox("Your odds are out of range", , "Odds Error") Else GoTo Accept
         GoTo Inputs
-332:    NewOdds = (CInt(CDbl(NewSum) * 100)) / 100
+Accept: NewOdds = (CInt(CDbl(OddsAnswer) * 100)) / 100
         TextBox5.Text = NewOdds : Label9.Text = NewOdds
     End Sub
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
