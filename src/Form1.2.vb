@@ -29,8 +29,8 @@ Partial Public Class Form1
         PictureBox1.Refresh() : Graph()
     End Sub
     Private Sub MainProg()
-        Dim StakeRem, Stake2, BankSum As Integer
-        Dim WinsOdds As Decimal
+        Dim Profit, StakeLevel, LevelSize As Integer
+        Dim RecentRate As Decimal
         Count = 0
         ' Opening in Append mode creates the file if it is missing, so the Input open that follows
         ' does not fail on a first run.
@@ -110,8 +110,8 @@ Rept:
             ' is never zero.
             If Wins = Nothing And Count <= 25 Then Wins = 1
             If Loss = Nothing And Count <= 25 Then Loss = 1
-            WinsOdds = Wins * (100 / (Wins + Loss))
-            If Count > 25 Then Label29.Text = Convert.ToInt32(WinsOdds * 100) / 100 & "%" Else Label29.Text = 0
+            RecentRate = Wins * (100 / (Wins + Loss))
+            If Count > 25 Then Label29.Text = Convert.ToInt32(RecentRate * 100) / 100 & "%" Else Label29.Text = 0
             ' LR counts the unbroken run of losses back from the latest bet.
             LR = 0 : f = Count
             Do Until f < 2
@@ -122,14 +122,14 @@ Rept:
         End If
         ' Profit is rounded to pence. Label36 shows a twelfth of it, e.g. a profit of 60 shows 5.
         Label32.Text = CInt((Val(TextBox1.Text) - Val(TextBox9.Text)) * 100) / 100 : Label36.Text = CInt(100 * (Val(Label32.Text) / 12)) / 100
-        BankSum = Val(TextBox9.Text) / 3
-        StakeRem = Val(TextBox1.Text) - Val(TextBox9.Text)
-        ' Example: a start of 300 gives BankSum 100. A bank of 600 gives 12 - 3 + 1 = 10. A bank
+        LevelSize = Val(TextBox9.Text) / 3
+        Profit = Val(TextBox1.Text) - Val(TextBox9.Text)
+        ' Example: a start of 300 gives LevelSize 100. A bank of 600 gives 12 - 3 + 1 = 10. A bank
         ' of 300 gives 13, which is capped at 12.
-        Stake2 = Int(12 - (StakeRem / BankSum)) + 1
-        If Stake2 > 12 Then Stake2 = 12
-        If Stake2 < 0 Then Stake2 = 0 : Label34.Text = Stake2 _
-        Else : Label34.Text = Stake2
+        StakeLevel = Int(12 - (Profit / LevelSize)) + 1
+        If StakeLevel > 12 Then StakeLevel = 12
+        If StakeLevel < 0 Then StakeLevel = 0 : Label34.Text = StakeLevel _
+        Else : Label34.Text = StakeLevel
         PictureBox1.Refresh()
         Graph()
     End Sub
