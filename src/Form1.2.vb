@@ -321,15 +321,13 @@ Accept: NewOdds = (CInt(CDbl(OddsAnswer) * 100)) / 100
     End Sub
     Private Sub BackupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupToolStripMenuItem.Click
         Dim strFilePath As String = "Horsehistory.txt" ' default path
-        ' Str adds a leading space for non-negative values, and Mid$ over the full length keeps
-        ' it, so the backup name starts with that space.
-        Dim strFilePath2 As String = Mid$(Str(TodayDate), 1, Len(Str(TodayDate)))
-        Dim strFilePath3 As String = strFilePath2 & "HorseHistory.txt"
+        ' Str adds a leading space for non-negative values, so the backup name starts with that space.
+        Dim strBackupPath As String = Str(TodayDate) & "HorseHistory.txt"
         ' File.Copy without overwrite throws if the target exists, so the old backup is deleted
         ' first.
         If System.IO.File.Exists(strFilePath) Then _
-            System.IO.File.Delete(strFilePath3) : System.IO.File.Copy(strFilePath, strFilePath3) _
-        Else System.IO.File.Create(strFilePath).Close() : System.IO.File.Copy(strFilePath, strFilePath3, True)
+            System.IO.File.Delete(strBackupPath) : System.IO.File.Copy(strFilePath, strBackupPath) _
+        Else System.IO.File.Create(strFilePath).Close() : System.IO.File.Copy(strFilePath, strBackupPath, True)
         MsgBox("File Copied", , "OK")
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
