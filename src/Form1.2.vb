@@ -171,8 +171,8 @@ Rept:
             Dim SL As New System.IO.StreamWriter("Horsehistory.txt")
             ' Two zero fields of width 10 make MainProg read a bank of 0 and ask for a new
             ' starting bank.
-            Dim str_Data As String = "0         0         "
-            SL.Write(str_Data) : SL.WriteLine() : SL.Close()
+            Dim HeaderLine As String = "0         0         "
+            SL.Write(HeaderLine) : SL.WriteLine() : SL.Close()
             Count = 0 : PictureBox1.Refresh() : Graph()
             TextBox6.Clear() : TextBox1.Text = 0 : TextBox9.Text = 0
             Label21.Text = "*" : Label23.Text = "*" : Label25.Text = "*"
@@ -198,8 +198,8 @@ Rept:
         Bank = Convert.ToInt32(Bank * 100) : Bank = Bank / 100
         ' Str puts a leading space before non-negative numbers. Each field is padded to its fixed
         ' width, and a value longer than its width makes Space throw.
-        Dim TotF As String = Str(Bank) & Space(10 - Len(Str(Bank))) & Str(StartBank) & Space(10 - Len(Str(StartBank)))
-        UpdateF.Write(TotF) : UpdateF.WriteLine()
+        Dim HeaderLine As String = Str(Bank) & Space(10 - Len(Str(Bank))) & Str(StartBank) & Space(10 - Len(Str(StartBank)))
+        UpdateF.Write(HeaderLine) : UpdateF.WriteLine()
         For f = 2 To Count
             UpdateF.Write(StrTime(f) & Space(8 - Len(StrTime(f))))
             UpdateF.Write(StrCourse(f) & Space(18 - Len(StrCourse(f))))
